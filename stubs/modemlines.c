@@ -30,28 +30,29 @@ static int remember(int fd, const char *path)
     return fd;
 }
 
+static int opened(const char *real_name, const char *path, int flags, va_list ap)
+{
+    int (*real_open)(const char *, int, ...) = dlsym(RTLD_NEXT, real_name);
+    mode_t mode = va_arg(ap, mode_t);
+    return remember(real_open(path, flags, mode), path);
+}
+
 int open(const char *path, int flags, ...)
 {
-    static int (*real_open)(const char *, int, ...);
     va_list ap;
     va_start(ap, flags);
-    mode_t mode = va_arg(ap, mode_t);
+    int fd = opened("open", path, flags, ap);
     va_end(ap);
-    if (!real_open)
-        real_open = dlsym(RTLD_NEXT, "open");
-    return remember(real_open(path, flags, mode), path);
+    return fd;
 }
 
 int open64(const char *path, int flags, ...)
 {
-    static int (*real_open64)(const char *, int, ...);
     va_list ap;
     va_start(ap, flags);
-    mode_t mode = va_arg(ap, mode_t);
+    int fd = opened("open64", path, flags, ap);
     va_end(ap);
-    if (!real_open64)
-        real_open64 = dlsym(RTLD_NEXT, "open64");
-    return remember(real_open64(path, flags, mode), path);
+    return fd;
 }
 
 int ioctl(int fd, unsigned long request, ...)

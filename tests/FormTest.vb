@@ -37,20 +37,20 @@ Public MustInherit Class FormTest
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs the action, closing each message box that it shows; returns their captions.</summary>
+    ''' <summary>Runs the action, closing each message box that it shows; returns their texts (Mono's message box keeps its text in msgbox_text).</summary>
     Protected Shared Function Answering(action As Action) As List(Of String)
-        Dim captions As New List(Of String)
+        Dim texts As New List(Of String)
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub()
                                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.GetType().Name = "MessageBoxForm").ToList()
-                                       captions.Add(box.Text)
+                                       texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
                                        box.Close()
                                    Next
                                End Sub
             t.Start()
             action()
         End Using
-        Return captions
+        Return texts
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -23,7 +23,7 @@ Public Class PortTests
         Try
             Dim f = ShowMain()
 
-            Assert.Equal({"Supported ports error..."}, Answering(Sub() Ctl(Of ComboBox)(f, "cboComPort" & p).SelectedItem = "COM25"))
+            Assert.StartsWith("Only COM 1 though COM 24 is supported", Assert.Single(Answering(Sub() Ctl(Of ComboBox)(f, "cboComPort" & p).SelectedItem = "COM25")))
             Assert.False(Ctl(Of GroupBox)(f, "grpEnable" & p).Enabled)
             Settings.Reload()
             Assert.Equal("", Settings("MyComPort" & p))
@@ -57,7 +57,7 @@ Public Class PortTests
             Dim f = ShowMain()
             Ctl(Of ComboBox)(f, "cboComPort" & p).SelectedItem = "COM4"
 
-            Assert.Equal({"Port in use error..."}, Answering(Sub() Ctl(Of RadioButton)(f, "rdoOpenPort" & p).PerformClick()))
+            Assert.Contains("The COM port is already in use!", Assert.Single(Answering(Sub() Ctl(Of RadioButton)(f, "rdoOpenPort" & p).PerformClick())))
             Assert.False(Ctl(Of SerialPort)(f, "sPort" & p).IsOpen)
             Assert.True(Ctl(Of RadioButton)(f, "rdoClosePort" & p).Checked)
             Assert.True(Ctl(Of ComboBox)(f, "cboComPort" & p).Enabled)

@@ -15,7 +15,7 @@ Public Class StartTests
         Environment.CurrentDirectory = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
         Dim f = ComSwitcherII.My.MyProject.Forms.frmMain
 
-        Assert.Equal({"Port scan error..."}, Answering(Sub() f.Show()))
+        Assert.StartsWith("No COM ports have been detected", Assert.Single(Answering(Sub() f.Show())))
         Assert.False(f.Visible)
     End Sub
 
