@@ -26,6 +26,7 @@ Public Class StartTests
         Settings("MyDtrHigh" & p) = "Relay on"
         Settings("MyRtsLow" & p) = "Pump off"
         Settings.Save()
+        Settings.Reload()
 
         Dim f = ShowMain()
 
