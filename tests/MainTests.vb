@@ -1,5 +1,3 @@
-Imports System.IO.Ports
-
 ''' <summary>frmMain's About, Help and Exit buttons.</summary>
 Public Class MainTests
     Inherits FormTest
