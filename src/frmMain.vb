@@ -567,11 +567,15 @@ Public Class frmMain
 
     'Handles code to disable/close the selected serial port...
     Private Sub rdoClosePortA_Click(sender As Object, e As EventArgs) Handles rdoClosePortA.Click
-        ' The labels are reset only when a port was actually open. Any exception from Close is
-        ' swallowed, so the form keeps showing the previous state.
+        ' The labels are reset only when a port was actually open. An exception from Close is
+        ' shown to the user, and the labels are reset all the same.
         Try
             If sPortA.IsOpen = True Then
-                sPortA.Close()
+                Try
+                    sPortA.Close()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Port close error...")
+                End Try
 
                 stalblActivePortA.Font = New Font(stalblActivePortA.Font, FontStyle.Regular)
                 stalblActivePortA.BackColor = SystemColors.Control
@@ -886,11 +890,15 @@ Public Class frmMain
 
     'Handles code to disable/close the selected serial port...
     Private Sub rdoClosePortB_Click(sender As Object, e As EventArgs) Handles rdoClosePortB.Click
-        ' The labels are reset only when a port was actually open. Any exception from Close is
-        ' swallowed.
+        ' The labels are reset only when a port was actually open. An exception from Close is
+        ' shown to the user, and the labels are reset all the same.
         Try
             If sPortB.IsOpen = True Then
-                sPortB.Close()
+                Try
+                    sPortB.Close()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Port close error...")
+                End Try
 
                 stalblActivePortB.Font = New Font(stalblActivePortB.Font, FontStyle.Regular)
                 stalblActivePortB.BackColor = SystemColors.Control

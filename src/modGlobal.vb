@@ -13,10 +13,10 @@ Module modGlobal
     Public gstrUserDtrHighA As String = "DTR Set Active High"
     Public gstrUserDtrLowA As String = "DTR Set Active Low"
     Public gstrUserRtsHighA As String = "RTS Set Active High"
-    Public gstrUserRtsLowA As String = "RTS Set Active High"
+    Public gstrUserRtsLowA As String = "RTS Set Active Low"
     Public gstrUserDtrHighB As String = "DTR Set Active High"
     Public gstrUserDtrLowB As String = "DTR Set Active Low"
     Public gstrUserRtsHighB As String = "RTS Set Active High"
-    Public gstrUserRtsLowB As String = "RTS Set Active High"
+    Public gstrUserRtsLowB As String = "RTS Set Active Low"
 
 End Module
