@@ -111,7 +111,7 @@ Public Class frmMain
             ' Only saved names "COM1" to "COM24" are restored. Any other value falls to the Else
             ' branch: PortName becomes "COM1" and the combobox text stays empty, so grpEnableA
             ' stays disabled. When the name matches a listed item, setting Text selects it, which
-            ' runs cboComPort_SelectedValueChanged.
+            ' runs cboComPortA_SelectedValueChanged.
             sPortA.PortName = "COM1"
             cboComPortA.Text = "COM1"
 
@@ -234,10 +234,10 @@ Public Class frmMain
             ' Setting Checked from code does not raise Click, so the handler is called directly.
             ' It pushes the saved DTR state onto sPortA and the label, then writes the same value
             ' back to the settings.
-            chkDtr_Click(sender, e)
+            chkDtrA_Click(sender, e)
         ElseIf My.Settings.MyDtrStateA = True Then
             chkDtrA.Checked = True
-            chkDtr_Click(sender, e)
+            chkDtrA_Click(sender, e)
         End If
 
         If My.Settings.MyRtsStateA = False Then
@@ -248,7 +248,7 @@ Public Class frmMain
 
         ' Called once after either branch so the saved RTS state reaches sPortA and its label.
         ' Setting Checked alone would leave the label showing the "Low" text set above.
-        chkRts_Click(sender, e)
+        chkRtsA_Click(sender, e)
 
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
@@ -413,7 +413,7 @@ Public Class frmMain
 #Region "COM Port A"
 
     'Handles program logic as the user changes the COM port setting in the dropdown combobox...
-    Private Sub cboComPort_SelectedValueChanged(sender As Object, e As EventArgs) Handles cboComPortA.SelectedValueChanged
+    Private Sub cboComPortA_SelectedValueChanged(sender As Object, e As EventArgs) Handles cboComPortA.SelectedValueChanged
 
         ' SerialPort will not accept a new PortName while open, so any open port is closed before
         ' the selection is applied.
@@ -626,7 +626,7 @@ Public Class frmMain
     End Sub
 
     'Logic for the "DTR" check box in the "Switch States" GroupBox...
-    Private Sub chkDtr_Click(sender As Object, e As EventArgs) Handles chkDtrA.Click
+    Private Sub chkDtrA_Click(sender As Object, e As EventArgs) Handles chkDtrA.Click
 
         'Change the color and the text label of the button when the user clicks on it...
         If chkDtrA.Checked = True Then
@@ -656,7 +656,7 @@ Public Class frmMain
     End Sub
 
     'Logic for the "RTS" check box in the "Switch States" GroupBox...
-    Private Sub chkRts_Click(sender As Object, e As EventArgs) Handles chkRtsA.Click
+    Private Sub chkRtsA_Click(sender As Object, e As EventArgs) Handles chkRtsA.Click
 
         'Change the color and the text label of the button when the user clicks on it...
         If chkRtsA.Checked = True Then

@@ -86,7 +86,7 @@ Public Class frmSetup
     ''' Defaults only fill the boxes; nothing is stored until Save and Exit. These texts must match
     ''' the fallbacks in btnSet_Click.
     ''' </summary>
-    Private Sub btnDefaults_Click(sender As Object, e As EventArgs) Handles btnDefaultsA.Click
+    Private Sub btnDefaultsA_Click(sender As Object, e As EventArgs) Handles btnDefaultsA.Click
         ' Port A
         txtDtrHighA.Text = "DTR Set Active High"
         txtDtrLowA.Text = "DTR Set Active Low"
